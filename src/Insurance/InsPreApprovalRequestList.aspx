@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Insurance_InsPreApprovalRequestList" CodeFile="InsPreApprovalRequestList.aspx.vb" EnableEventValidation="false" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Insurance_InsPreApprovalRequestList" CodeBehind="InsPreApprovalRequestList.aspx.vb" EnableEventValidation="false" %>
 
 <%@ Register Assembly="DevExpress.Web.v12.2, Version=12.2.12.0, Culture=neutral, PublicKeyToken=b88d1754d700e49a"
     Namespace="DevExpress.Web.ASPxEditors" TagPrefix="dx" %>
