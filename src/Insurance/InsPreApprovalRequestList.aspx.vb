@@ -54,6 +54,7 @@ Public Class Insurance_InsPreApprovalRequestList
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim gen As New GenFunction
         gen.CheckSession()
+        ScriptManager1.RegisterPostBackControl(hidden_button)
         Try
             If Not IsPostBack Then
                 Dim i As Integer
