@@ -87,6 +87,10 @@
 
 
         }
+        function ValidAlphabet(e) {
+            var key = e.which || e.keyCode;
+            return key < 32 || /[A-Za-z0-9]/.test(String.fromCharCode(key));
+        }
        
     </script>
     <link rel="stylesheet" href="" type="text/css" />
