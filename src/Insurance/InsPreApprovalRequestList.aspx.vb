@@ -91,8 +91,8 @@ Public Class Insurance_InsPreApprovalRequestList
             Dim ltr As New Literal
             ltr.Text = hdn_value.Value
             ltr.RenderControl(htmlTW)
-            Response.AppendHeader("content-disposition", "attachment;filename=PendingPrerequestList.xls")
             dt = objInventory.GetHospitalDetails()
+            Response.AppendHeader("content-disposition", "attachment;filename=PendingPrerequestList.xls")
             If dt.Rows.Count > 0 Then
                 Response.Write("<center><span style='color:Purple'><b>" & dt.Rows(0).Item("hoc_name").ToString & "</b><br/>" & dt.Rows(0).Item("Address").ToString & "<br />" & dt.Rows(0).Item("hoc_phone").ToString & "</span></center><br>")
             End If
