@@ -87,7 +87,6 @@ Public Class Insurance_InsPreApprovalRequestList
         Dim stringwriter As New StringWriter(sb)
         htmlTW = New HtmlTextWriter(stringwriter)
         Try
-            Dim strhtml As String = hdn_value.Value
             Dim ltr As New Literal
             ltr.Text = hdn_value.Value
             ltr.RenderControl(htmlTW)
@@ -120,8 +119,7 @@ Public Class Insurance_InsPreApprovalRequestList
     End Sub
     <System.Web.Services.WebMethod()> _
     Public Shared Function PatientNumberConvert(ByVal ptno As String) As String
-        Dim str As String = New PatientBLL().PatientNumberConvert(ptno.Trim.ToUpper)
-        Return str
+        Return New PatientBLL().PatientNumberConvert(ptno.Trim.ToUpper)
     End Function
 
     Protected Sub btnClear_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClear.ServerClick
