@@ -81,7 +81,7 @@ Public Class Insurance_InsPreApprovalRequestList
 
     Protected Sub hidden_button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles hidden_button.Click
         Dim dt As New DataTable
-        Dim objInventory As New InsuranceBLL
+        Dim objInsurance As New InsuranceBLL
         Dim htmlTW As HtmlTextWriter
         Dim sb As New StringBuilder()
         Dim stringwriter As New StringWriter(sb)
@@ -90,7 +90,7 @@ Public Class Insurance_InsPreApprovalRequestList
             Dim ltr As New Literal
             ltr.Text = hdn_value.Value
             ltr.RenderControl(htmlTW)
-            dt = objInventory.GetHospitalDetails()
+            dt = objInsurance.GetHospitalDetails()
             Response.AppendHeader("content-disposition", "attachment;filename=PendingPrerequestList.xls")
             If dt.Rows.Count > 0 Then
                 Response.Write("<center><span style='color:Purple'><b>" & dt.Rows(0).Item("hoc_name").ToString & "</b><br/>" & dt.Rows(0).Item("Address").ToString & "<br />" & dt.Rows(0).Item("hoc_phone").ToString & "</span></center><br>")
